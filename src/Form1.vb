@@ -98,16 +98,20 @@ Public Class Form1
             End If
             state = False
             For i As Integer = 0 To pson.Length - 1  '根据中奖名单的长度循环
-                ' Checks every slot against this past winner, and every pair of slots against each
-                ' other, 28 pairs in all.
-                If Label1.Text = pson(i).ToString() Or Label2.Text = pson(i).ToString() Or Label3.Text = pson(i).ToString() Or Label4.Text = pson(i).ToString() Or Label5.Text = pson(i).ToString() Or Label6.Text = pson(i).ToString() Or Label7.Text = pson(i).ToString() Or Label8.Text = pson(i).ToString() _
-                   Or Label1.Text = Label2.Text Or Label1.Text = Label3.Text Or Label1.Text = Label4.Text Or Label1.Text = Label5.Text Or Label1.Text = Label6.Text Or Label1.Text = Label7.Text Or Label1.Text = Label8.Text Or Label2.Text = Label3.Text Or Label2.Text = Label4.Text Or Label2.Text = Label5.Text Or Label2.Text = Label6.Text Or Label2.Text = Label7.Text Or Label2.Text = Label8.Text _
-                   Or Label3.Text = Label4.Text Or Label3.Text = Label5.Text Or Label3.Text = Label6.Text Or Label3.Text = Label7.Text Or Label3.Text = Label8.Text Or Label4.Text = Label5.Text Or Label4.Text = Label6.Text Or Label4.Text = Label7.Text Or Label4.Text = Label8.Text Or Label5.Text = Label6.Text Or Label5.Text = Label7.Text Or Label5.Text = Label8.Text Or Label6.Text = Label7.Text Or Label6.Text = Label8.Text Or Label7.Text = Label8.Text Then
-                    '如果重复 重抽
+                ' Checks every slot against this past winner.
+                If Label1.Text = pson(i).ToString() Or Label2.Text = pson(i).ToString() Or Label3.Text = pson(i).ToString() Or Label4.Text = pson(i).ToString() Or Label5.Text = pson(i).ToString() Or Label6.Text = pson(i).ToString() Or Label7.Text = pson(i).ToString() Or Label8.Text = pson(i).ToString() Then
                     state = True
                     rnd()
                 End If
             Next
+            ' Checks every pair of slots against each other, 28 pairs in all, also when there are no
+            ' earlier winners.
+            If Label1.Text = Label2.Text Or Label1.Text = Label3.Text Or Label1.Text = Label4.Text Or Label1.Text = Label5.Text Or Label1.Text = Label6.Text Or Label1.Text = Label7.Text Or Label1.Text = Label8.Text Or Label2.Text = Label3.Text Or Label2.Text = Label4.Text Or Label2.Text = Label5.Text Or Label2.Text = Label6.Text Or Label2.Text = Label7.Text Or Label2.Text = Label8.Text _
+               Or Label3.Text = Label4.Text Or Label3.Text = Label5.Text Or Label3.Text = Label6.Text Or Label3.Text = Label7.Text Or Label3.Text = Label8.Text Or Label4.Text = Label5.Text Or Label4.Text = Label6.Text Or Label4.Text = Label7.Text Or Label4.Text = Label8.Text Or Label5.Text = Label6.Text Or Label5.Text = Label7.Text Or Label5.Text = Label8.Text Or Label6.Text = Label7.Text Or Label6.Text = Label8.Text Or Label7.Text = Label8.Text Then
+                '如果重复 重抽
+                state = True
+                rnd()
+            End If
         End While
         ' With earlier winners the file keeps its old text and gets eight new lines; otherwise it
         ' holds only the eight names.
@@ -121,7 +125,7 @@ Public Class Form1
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If File.Exists(Application.StartupPath + "\BK.jpg") Then
-            Me.BackgroundImage = System.Drawing.Image.FromFile(Application.StartupPath + "\BK.jpg")
+            Me.BackgroundImage = System.Drawing.Image.FromFile(Path.Combine(Application.StartupPath, "BK.jpg"))
         End If
         reload()
 
