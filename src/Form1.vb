@@ -54,7 +54,7 @@ Public Class Form1
             conf = n.Length
         End If
         If File.Exists(Application.StartupPath + "\中奖名单.txt") Then
-            list = File.ReadAllText("中奖名单.txt") '（中奖名单需要在同一个目录下）
+            list = File.ReadAllText(Application.StartupPath + "\中奖名单.txt") '（中奖名单需要在同一个目录下）
         End If
 
         ' All slots use Label1.Width. For a width of 1920 and 298: (1920-298)/5 = 324.4, so Left =
@@ -90,11 +90,16 @@ Public Class Form1
         ' Stops the flashing first so the labels hold still while they are checked and saved.
         Timer1.Enabled = False
         ' Each pass rereads the winners file and redraws all eight slots on any hit, so the loop
-        ' ends only after a full pass with no match.
+        ' ends only after a full pass with no match, or at once, saving nothing, when fewer than
+        ' eight roster names have not won.
         While state
             Dim pson() As String = New String() {}
-            If File.Exists("中奖名单.txt") Then
-                pson = (File.ReadAllLines("中奖名单.txt")) '读取历史中奖名单到pson变量
+            If File.Exists(Application.StartupPath + "\中奖名单.txt") Then
+                pson = (File.ReadAllLines(Application.StartupPath + "\中奖名单.txt")) '读取历史中奖名单到pson变量
+            End If
+            If roster.Except(pson).Count() < 8 Then '未中奖的不足8人 再抽也不会结束
+                MsgBox("未中奖的名单不足8人，无法抽奖")
+                Exit Sub
             End If
             state = False
             For i As Integer = 0 To pson.Length - 1  '根据中奖名单的长度循环
@@ -116,9 +121,9 @@ Public Class Form1
         ' With earlier winners the file keeps its old text and gets eight new lines; otherwise it
         ' holds only the eight names.
         If list IsNot Nothing AndAlso list.Length > 0 Then
-            File.WriteAllText("中奖名单.txt", list + vbNewLine + Label1.Text + vbNewLine + Label2.Text + vbNewLine + Label3.Text + vbNewLine + Label4.Text + vbNewLine + Label5.Text + vbNewLine + Label6.Text + vbNewLine + Label7.Text + vbNewLine + Label8.Text + vbNewLine) '保存中奖名单
+            File.WriteAllText(Application.StartupPath + "\中奖名单.txt", list + vbNewLine + Label1.Text + vbNewLine + Label2.Text + vbNewLine + Label3.Text + vbNewLine + Label4.Text + vbNewLine + Label5.Text + vbNewLine + Label6.Text + vbNewLine + Label7.Text + vbNewLine + Label8.Text + vbNewLine) '保存中奖名单
         Else
-            File.WriteAllText("中奖名单.txt", Label1.Text + vbNewLine + Label2.Text + vbNewLine + Label3.Text + vbNewLine + Label4.Text + vbNewLine + Label5.Text + vbNewLine + Label6.Text + vbNewLine + Label7.Text + vbNewLine + Label8.Text + vbNewLine) '保存中奖名单
+            File.WriteAllText(Application.StartupPath + "\中奖名单.txt", Label1.Text + vbNewLine + Label2.Text + vbNewLine + Label3.Text + vbNewLine + Label4.Text + vbNewLine + Label5.Text + vbNewLine + Label6.Text + vbNewLine + Label7.Text + vbNewLine + Label8.Text + vbNewLine) '保存中奖名单
 
         End If
     End Sub
@@ -138,6 +143,10 @@ Public Class Form1
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
         If Timer1.Enabled = False Then '停止状态下点击  则开始 
+            If conf = 0 Then '没有名单 无从抽起
+                MsgBox("抽奖名单.txt 不存在或为空")
+                Exit Sub
+            End If
             Timer1.Enabled = True
             Button1.Text = "停 止"
         Else  '运行时状态点击  则停止

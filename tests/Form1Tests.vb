@@ -1,5 +1,6 @@
 ' Each test puts the lists in the program's folder (the test host's under dotnet test), makes it
-' the current folder, drives Form1 with pumped messages and removes what it wrote.
+' the current folder (one draw runs from another), drives Form1 with pumped messages and removes
+' what it wrote.
 Public Class Form1Tests
     Implements IDisposable
 
@@ -48,6 +49,27 @@ Public Class Form1Tests
         Return {form.Label1, form.Label2, form.Label3, form.Label4, form.Label5, form.Label6, form.Label7, form.Label8}
     End Function
 
+    ' Runs action while a timer closes each message box that the form opens, and returns how many it
+    ' closed. The timer also hands the form free names, so that a draw that would never end fails the
+    ' test instead of hanging it.
+    Private Shared Function Answered(form As 抽奖.Form1, action As Action) As Integer
+        Dim closed = 0
+        Using closer As New Windows.Forms.Timer With {.Interval = 300}
+            AddHandler closer.Tick,
+                Sub()
+                    For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(other) other IsNot form).ToArray()
+                        box.Close()
+                        closed += 1
+                    Next
+                    form.roster = Enumerable.Range(1, 8).Select(Function(i) "新" & i).ToArray()
+                End Sub
+            closer.Start()
+            action()
+            Pump(400)
+        End Using
+        Return closed
+    End Function
+
     <Fact>
     Public Sub StartLoadsTheListsAndTheBackground()
         Dim names = WriteRoster(30)
@@ -82,6 +104,20 @@ Public Class Form1Tests
         Dim saved = File.ReadAllLines("中奖名单.txt")
         Assert.Equal(Slots(form).Select(Function(slot) slot.Text), saved)
         Assert.Equal(names.OrderBy(Function(name) name), saved.OrderBy(Function(name) name))
+
+        ' A second draw has no free names left: it says so and leaves the winners as they are.
+        form.AcceptButton.PerformClick()
+        Pump(100)
+        Assert.Equal(1, Answered(form, AddressOf form.AcceptButton.PerformClick))
+        Assert.Equal(saved, File.ReadAllLines("中奖名单.txt"))
+    End Sub
+
+    <Fact>
+    Public Sub StartWithoutARosterSaysSoAndDoesNotFlash()
+        Dim form = Open()
+        Assert.Equal(1, Answered(form, AddressOf form.AcceptButton.PerformClick))
+        Assert.False(form.Timer1.Enabled)
+        Assert.Equal("开 始", form.Button1.Text)
     End Sub
 
     <Fact>
@@ -89,12 +125,13 @@ Public Class Form1Tests
         Dim names = WriteRoster(40)
         Dim earlier = String.Join(vbNewLine, names.Take(16))
         File.WriteAllText("中奖名单.txt", earlier)
+        Directory.SetCurrentDirectory(Path.GetTempPath())
         Dim form = Open()
         form.AcceptButton.PerformClick()
         Pump(100)
         form.AcceptButton.PerformClick()
 
-        Dim text = File.ReadAllText("中奖名单.txt")
+        Dim text = File.ReadAllText(Path.Combine(folder, "中奖名单.txt"))
         Assert.StartsWith(earlier, text)
         Dim added = text.Substring(earlier.Length).Split({vbNewLine}, StringSplitOptions.RemoveEmptyEntries)
         Assert.Equal(8, added.Length)
