@@ -2,38 +2,38 @@ Imports System.IO
 
 Public Class Form1
     Public roster As String() '参赛名单 '存储文本到数组
-    Public conf As Integer '名单数
-    Public list As String '中奖名单'存储文本到数组
+    Public rosterCount As Integer '名单数
+    Public winnersText As String '中奖名单'存储文本到数组
     Public MyRnd As New Random()
     Dim n As Integer
     Private Sub rnd() '随机显示
-        ' Next(0, conf) gives 0 to conf-1. roster must be loaded and non-empty before the timer
-        ' runs.
-        n = MyRnd.Next(0, conf)
+        ' Next(0, rosterCount) gives 0 to rosterCount-1. roster must be loaded and non-empty before
+        ' the timer runs.
+        n = MyRnd.Next(0, rosterCount)
         Label1.Text = roster(n).ToString() '位数必选结束
-        n = MyRnd.Next(0, conf)
+        n = MyRnd.Next(0, rosterCount)
         Label2.Text = roster(n).ToString() '位数必选结束
 
 
-        n = MyRnd.Next(0, conf)
+        n = MyRnd.Next(0, rosterCount)
         Label3.Text = roster(n).ToString() '位数必选结束
 
 
-        n = MyRnd.Next(0, conf)
+        n = MyRnd.Next(0, rosterCount)
         Label4.Text = roster(n).ToString() '位数必选结束
 
 
-        n = MyRnd.Next(0, conf)
+        n = MyRnd.Next(0, rosterCount)
         Label5.Text = roster(n).ToString() '位数必选结束
 
 
-        n = MyRnd.Next(0, conf)
+        n = MyRnd.Next(0, rosterCount)
         Label6.Text = roster(n).ToString() '位数必选结束
 
 
-        n = MyRnd.Next(0, conf)
+        n = MyRnd.Next(0, rosterCount)
         Label7.Text = roster(n).ToString() '位数必选结束
-        n = MyRnd.Next(0, conf)
+        n = MyRnd.Next(0, rosterCount)
         Label8.Text = roster(n).ToString() '位数必选结束
         '-------------------------------------负能量
         Application.DoEvents()
@@ -51,10 +51,10 @@ Public Class Form1
         If File.Exists(Application.StartupPath + "\抽奖名单.txt") Then
             Dim n() As String = File.ReadAllLines(Application.StartupPath + "\抽奖名单.txt")
             roster = n
-            conf = n.Length
+            rosterCount = n.Length
         End If
         If File.Exists(Application.StartupPath + "\中奖名单.txt") Then
-            list = File.ReadAllText(Application.StartupPath + "\中奖名单.txt") '（中奖名单需要在同一个目录下）
+            winnersText = File.ReadAllText(Application.StartupPath + "\中奖名单.txt") '（中奖名单需要在同一个目录下）
         End If
 
         ' All slots use Label1.Width. For a width of 1920 and 298: (1920-298)/5 = 324.4, so Left =
@@ -86,26 +86,26 @@ Public Class Form1
     End Sub
 
     Private Sub cj() '抽奖
-        Dim state As Boolean = True
+        Dim redraw As Boolean = True
         ' Stops the flashing first so the labels hold still while they are checked and saved.
         Timer1.Enabled = False
         ' Each pass rereads the winners file and redraws all eight slots on any hit, so the loop
         ' ends only after a full pass with no match, or at once, saving nothing, when fewer than
         ' eight roster names have not won.
-        While state
-            Dim pson() As String = New String() {}
+        While redraw
+            Dim pastWinners() As String = New String() {}
             If File.Exists(Application.StartupPath + "\中奖名单.txt") Then
-                pson = (File.ReadAllLines(Application.StartupPath + "\中奖名单.txt")) '读取历史中奖名单到pson变量
+                pastWinners = (File.ReadAllLines(Application.StartupPath + "\中奖名单.txt")) '读取历史中奖名单到pson变量
             End If
-            If roster.Except(pson).Count() < 8 Then '未中奖的不足8人 再抽也不会结束
+            If roster.Except(pastWinners).Count() < 8 Then '未中奖的不足8人 再抽也不会结束
                 MsgBox("未中奖的名单不足8人，无法抽奖")
                 Exit Sub
             End If
-            state = False
-            For i As Integer = 0 To pson.Length - 1  '根据中奖名单的长度循环
+            redraw = False
+            For i As Integer = 0 To pastWinners.Length - 1  '根据中奖名单的长度循环
                 ' Checks every slot against this past winner.
-                If Label1.Text = pson(i).ToString() Or Label2.Text = pson(i).ToString() Or Label3.Text = pson(i).ToString() Or Label4.Text = pson(i).ToString() Or Label5.Text = pson(i).ToString() Or Label6.Text = pson(i).ToString() Or Label7.Text = pson(i).ToString() Or Label8.Text = pson(i).ToString() Then
-                    state = True
+                If Label1.Text = pastWinners(i).ToString() Or Label2.Text = pastWinners(i).ToString() Or Label3.Text = pastWinners(i).ToString() Or Label4.Text = pastWinners(i).ToString() Or Label5.Text = pastWinners(i).ToString() Or Label6.Text = pastWinners(i).ToString() Or Label7.Text = pastWinners(i).ToString() Or Label8.Text = pastWinners(i).ToString() Then
+                    redraw = True
                     rnd()
                 End If
             Next
@@ -114,14 +114,14 @@ Public Class Form1
             If Label1.Text = Label2.Text Or Label1.Text = Label3.Text Or Label1.Text = Label4.Text Or Label1.Text = Label5.Text Or Label1.Text = Label6.Text Or Label1.Text = Label7.Text Or Label1.Text = Label8.Text Or Label2.Text = Label3.Text Or Label2.Text = Label4.Text Or Label2.Text = Label5.Text Or Label2.Text = Label6.Text Or Label2.Text = Label7.Text Or Label2.Text = Label8.Text _
                Or Label3.Text = Label4.Text Or Label3.Text = Label5.Text Or Label3.Text = Label6.Text Or Label3.Text = Label7.Text Or Label3.Text = Label8.Text Or Label4.Text = Label5.Text Or Label4.Text = Label6.Text Or Label4.Text = Label7.Text Or Label4.Text = Label8.Text Or Label5.Text = Label6.Text Or Label5.Text = Label7.Text Or Label5.Text = Label8.Text Or Label6.Text = Label7.Text Or Label6.Text = Label8.Text Or Label7.Text = Label8.Text Then
                 '如果重复 重抽
-                state = True
+                redraw = True
                 rnd()
             End If
         End While
         ' With earlier winners the file keeps its old text and gets eight new lines; otherwise it
         ' holds only the eight names.
-        If list IsNot Nothing AndAlso list.Length > 0 Then
-            File.WriteAllText(Application.StartupPath + "\中奖名单.txt", list + vbNewLine + Label1.Text + vbNewLine + Label2.Text + vbNewLine + Label3.Text + vbNewLine + Label4.Text + vbNewLine + Label5.Text + vbNewLine + Label6.Text + vbNewLine + Label7.Text + vbNewLine + Label8.Text + vbNewLine) '保存中奖名单
+        If winnersText IsNot Nothing AndAlso winnersText.Length > 0 Then
+            File.WriteAllText(Application.StartupPath + "\中奖名单.txt", winnersText + vbNewLine + Label1.Text + vbNewLine + Label2.Text + vbNewLine + Label3.Text + vbNewLine + Label4.Text + vbNewLine + Label5.Text + vbNewLine + Label6.Text + vbNewLine + Label7.Text + vbNewLine + Label8.Text + vbNewLine) '保存中奖名单
         Else
             File.WriteAllText(Application.StartupPath + "\中奖名单.txt", Label1.Text + vbNewLine + Label2.Text + vbNewLine + Label3.Text + vbNewLine + Label4.Text + vbNewLine + Label5.Text + vbNewLine + Label6.Text + vbNewLine + Label7.Text + vbNewLine + Label8.Text + vbNewLine) '保存中奖名单
 
@@ -143,15 +143,15 @@ Public Class Form1
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
         If Timer1.Enabled = False Then '停止状态下点击  则开始 
-            If conf = 0 Then '没有名单 无从抽起
+            If rosterCount = 0 Then '没有名单 无从抽起
                 MsgBox("抽奖名单.txt 不存在或为空")
                 Exit Sub
             End If
             Timer1.Enabled = True
             Button1.Text = "停 止"
         Else  '运行时状态点击  则停止
-            ' reload must run before cj so list holds the current winners file, which cj rewrites
-            ' as the old text plus the eight new names.
+            ' reload must run before cj so winnersText holds the current winners file, which cj
+            ' rewrites as the old text plus the eight new names.
             reload()
             cj()
             Button1.Text = "开 始"
