@@ -10,31 +10,31 @@ Public Class Form1
         ' Next(0, rosterCount) gives 0 to rosterCount-1. roster must be loaded and non-empty before
         ' the timer runs.
         n = MyRnd.Next(0, rosterCount)
-        Label1.Text = roster(n).ToString() '位数必选结束
+        Label1.Text = roster(n) '位数必选结束
         n = MyRnd.Next(0, rosterCount)
-        Label2.Text = roster(n).ToString() '位数必选结束
-
-
-        n = MyRnd.Next(0, rosterCount)
-        Label3.Text = roster(n).ToString() '位数必选结束
+        Label2.Text = roster(n) '位数必选结束
 
 
         n = MyRnd.Next(0, rosterCount)
-        Label4.Text = roster(n).ToString() '位数必选结束
+        Label3.Text = roster(n) '位数必选结束
 
 
         n = MyRnd.Next(0, rosterCount)
-        Label5.Text = roster(n).ToString() '位数必选结束
+        Label4.Text = roster(n) '位数必选结束
 
 
         n = MyRnd.Next(0, rosterCount)
-        Label6.Text = roster(n).ToString() '位数必选结束
+        Label5.Text = roster(n) '位数必选结束
 
 
         n = MyRnd.Next(0, rosterCount)
-        Label7.Text = roster(n).ToString() '位数必选结束
+        Label6.Text = roster(n) '位数必选结束
+
+
         n = MyRnd.Next(0, rosterCount)
-        Label8.Text = roster(n).ToString() '位数必选结束
+        Label7.Text = roster(n) '位数必选结束
+        n = MyRnd.Next(0, rosterCount)
+        Label8.Text = roster(n) '位数必选结束
         '-------------------------------------负能量
         Application.DoEvents()
         Label1.Visible = True
@@ -49,9 +49,8 @@ Public Class Form1
     End Sub
     Private Sub reload() '读取文件  改变位置
         If File.Exists(Application.StartupPath + "\抽奖名单.txt") Then
-            Dim n() As String = File.ReadAllLines(Application.StartupPath + "\抽奖名单.txt")
-            roster = n
-            rosterCount = n.Length
+            roster = File.ReadAllLines(Application.StartupPath + "\抽奖名单.txt")
+            rosterCount = roster.Length
         End If
         If File.Exists(Application.StartupPath + "\中奖名单.txt") Then
             winnersText = File.ReadAllText(Application.StartupPath + "\中奖名单.txt") '（中奖名单需要在同一个目录下）
@@ -95,7 +94,7 @@ Public Class Form1
         While redraw
             Dim pastWinners() As String = New String() {}
             If File.Exists(Application.StartupPath + "\中奖名单.txt") Then
-                pastWinners = (File.ReadAllLines(Application.StartupPath + "\中奖名单.txt")) '读取历史中奖名单到pson变量
+                pastWinners = File.ReadAllLines(Application.StartupPath + "\中奖名单.txt") '读取历史中奖名单到pastWinners变量
             End If
             If roster.Except(pastWinners).Count() < 8 Then '未中奖的不足8人 再抽也不会结束
                 MsgBox("未中奖的名单不足8人，无法抽奖")
@@ -104,7 +103,7 @@ Public Class Form1
             redraw = False
             For i As Integer = 0 To pastWinners.Length - 1  '根据中奖名单的长度循环
                 ' Checks every slot against this past winner.
-                If Label1.Text = pastWinners(i).ToString() Or Label2.Text = pastWinners(i).ToString() Or Label3.Text = pastWinners(i).ToString() Or Label4.Text = pastWinners(i).ToString() Or Label5.Text = pastWinners(i).ToString() Or Label6.Text = pastWinners(i).ToString() Or Label7.Text = pastWinners(i).ToString() Or Label8.Text = pastWinners(i).ToString() Then
+                If Label1.Text = pastWinners(i) Or Label2.Text = pastWinners(i) Or Label3.Text = pastWinners(i) Or Label4.Text = pastWinners(i) Or Label5.Text = pastWinners(i) Or Label6.Text = pastWinners(i) Or Label7.Text = pastWinners(i) Or Label8.Text = pastWinners(i) Then
                     redraw = True
                     rnd()
                 End If
